@@ -52,7 +52,7 @@ Public Class Form1
 
 #Region "Dichiarazioni"
     ' Information about this application
-    Const AppName As String = "Fenrara FileXplorer 5"
+    Friend Const AppName As String = "Fenrara FileXplorer 5"
     Private Declare Function FindWindowEx Lib "user32" Alias "FindWindowExA" (ByVal hWnd1 As Long, ByVal hWnd2 As Long, ByVal lpsz1 As String, ByVal lpsz2 As String) As Long
     Private Declare Function SHAutoComplete Lib "Shlwapi.dll" (ByVal hWndEdit As Long, ByVal dwFlags As Long) As Long
     Private Declare Function ExtractIconEx Lib "shell32.dll" Alias "ExtractIconExA" (ByVal lpszFile As String, ByVal nIconIndex As Integer, <Out()> ByRef phiconLarge As IntPtr, <Out()> ByRef phiconSmall As IntPtr, ByVal nIcons As Integer) As Integer
