@@ -851,10 +851,10 @@ Public Class Form1
             ElseIf IO.File.Exists(selected) Then
                 ' If is a file set the window to the file directory and selects the file
                 Dim i As Long
-                ' Finds the last backslash. For "C:\pics\a.jpg" it sits at index 7, and
+                ' Finds the last separator. For "C:\pics\a.jpg" it sits at index 7, and
                 ' Mid(selected, 1, 7) gives "C:\pics".
                 For i = selected.Length - 1 To 1 Step -1
-                    If selected(i) = "\" Then Exit For
+                    If selected(i) = IO.Path.DirectorySeparatorChar Then Exit For
                 Next
                 selected = Mid(selected, 1, i)
                 drvDrives.Drive = Mid(selected, 1, 2)
@@ -925,7 +925,7 @@ Public Class Form1
         Try
             ' Removes the doubled separator when StartupPath ends in a backslash, for example
             ' "C:\" + "\sfx5help.chm".
-            Help.ShowHelp(Me, (Application.StartupPath & "\sfx5help.chm").Replace("\\", "\"))
+            Help.ShowHelp(Me, (Application.StartupPath & IO.Path.DirectorySeparatorChar & "sfx5help.chm").Replace(IO.Path.DirectorySeparatorChar & IO.Path.DirectorySeparatorChar, IO.Path.DirectorySeparatorChar))
         Catch ex As Exception
             MsgBox(ObtainStringLang("strHelpNotFound"), MsgBoxStyle.Critical)
             Exit Sub
@@ -1164,11 +1164,11 @@ Public Class Form1
     End Sub
     Private Sub fleFiles_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fleFiles.SelectedIndexChanged
         ' If a file is selected in the directory then try to open it
-        If Mid(dirDirs.Path, Len(dirDirs.Path), 1) = "\" Then
+        If Mid(dirDirs.Path, Len(dirDirs.Path), 1) = IO.Path.DirectorySeparatorChar Then
             ' Avoids a doubled separator at a root such as "C:\".
             txtPath.Text = dirDirs.Path & fleFiles.FileName
         Else
-            txtPath.Text = dirDirs.Path & "\" & fleFiles.FileName
+            txtPath.Text = dirDirs.Path & IO.Path.DirectorySeparatorChar & fleFiles.FileName
         End If
         ViewFile()
     End Sub

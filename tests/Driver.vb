@@ -1,0 +1,50 @@
+Imports System.IO
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Opens Form1 as Main does and drives its Private handlers; makes the sample files.
+''' </summary>
+Friend Module Driver
+    Friend ReadOnly Folder As String = MakeSamples()
+
+    Private Function MakeSamples() As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "gartenex-tests")
+        Directory.CreateDirectory(Path.Combine(dir, "sub"))
+        Using picture As New Bitmap(800, 600)
+            picture.Save(Path.Combine(dir, "a.png"), Imaging.ImageFormat.Png)
+        End Using
+        File.WriteAllText(Path.Combine(dir, "b.txt"), "alpha beta alpha")
+        File.WriteAllText(Path.Combine(dir, "c.rtf"), "{\rtf1\ansi {\b Bold} text\par}")
+        File.WriteAllBytes(Path.Combine(dir, "d.wav"), Text.Encoding.ASCII.GetBytes("RIFF0000WAVEfmt "))
+        Return dir
+    End Function
+
+    Friend Function Sample(ByVal name As String) As String
+        Return Path.Combine(Folder, name)
+    End Function
+
+    Friend Function Open() As Form1
+        Dim form As New Form1
+        form.Show()
+        Application.DoEvents()
+        form.lstFiles.Items.Clear()
+        Return form
+    End Function
+
+    Friend Function Run(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Dim method As MethodInfo = target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        Return method.Invoke(target, args)
+    End Function
+
+    Friend Function GetField(ByVal target As Object, ByVal name As String) As Object
+        Return target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target)
+    End Function
+
+    ''' <summary>Types a path in the path box and presses Enter.</summary>
+    Friend Sub EnterPath(ByVal form As Form1, ByVal text As String)
+        form.txtPath.Text = text
+        Run(form, "txtPath_KeyDown", form.txtPath, New KeyEventArgs(Keys.Enter))
+    End Sub
+End Module
