@@ -531,7 +531,7 @@ Public Class Form1
                 Me.StatusBarPanel3.Text = FileInViewInfo.Attributes.ToString
                 Me.StatusBarPanel4.Text = FileInViewInfo.CreationTime.ToString
                 Me.StatusBarPanel5.Text = FileInViewInfo.LastAccessTime.ToString
-                Me.StatusBarPanel6.Text = FileInViewInfo.LastAccessTime.ToString
+                Me.StatusBarPanel6.Text = FileInViewInfo.LastWriteTime.ToString
                 Me.sbStatusBar.ShowPanels = True
                 Exit Sub
             End If
@@ -541,7 +541,7 @@ Public Class Form1
             Me.StatusBarPanel3.Text = FileInViewInfo.Attributes.ToString
             Me.StatusBarPanel4.Text = FileInViewInfo.CreationTime.ToString
             Me.StatusBarPanel5.Text = FileInViewInfo.LastAccessTime.ToString
-            Me.StatusBarPanel6.Text = FileInViewInfo.LastAccessTime.ToString
+            Me.StatusBarPanel6.Text = FileInViewInfo.LastWriteTime.ToString
             Me.sbStatusBar.ShowPanels = True
 
         Catch ex As Exception
@@ -781,10 +781,13 @@ Public Class Form1
 
 #Region "Zoom section"
     Private Sub mnuImageZoomIngr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuImageZoomIngr.Click
-        Zoom(1)
+        ' One step up the zoom list, which runs from 500% at index 0 down to 10%.
+        If cmbZoom.SelectedIndex > 0 Then cmbZoom.SelectedIndex -= 1
+        Zoom(ZoomPreparateLong(cmbZoom.Text))
     End Sub
     Private Sub mnuImageZoomRid_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuImageZoomRid.Click
-        Zoom(-1)
+        If cmbZoom.SelectedIndex < cmbZoom.Items.Count - 1 Then cmbZoom.SelectedIndex += 1
+        Zoom(ZoomPreparateLong(cmbZoom.Text))
     End Sub
     ''' <summary>
     ''' factor is a percentage of the image's own size, accepted from 1 to 500.
@@ -1037,7 +1040,7 @@ Public Class Form1
     Private Sub chkScroll_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkScroll.CheckedChanged
         ' Unchecking here re-enters this handler. With the restored 2000 ms it then calls
         ' ActivateScroll(False).
-        If txtScroll.Text.Length = 0 Or CInt(txtScroll.Text) <= 0 Then
+        If txtScroll.Text.Length = 0 OrElse CInt(txtScroll.Text) <= 0 Then
             txtScroll.Text = 2000
             chkScroll.Checked = False
             MsgBox(ObtainStringLang("strMsgTime"), MsgBoxStyle.Exclamation)
