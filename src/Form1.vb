@@ -493,7 +493,9 @@ Public Class Form1
         Me.TopMost = WasTop
         rtfText.Focus()
         ' RichTextBoxFinds.None searches case-insensitively from FindStart to the end of the text.
-        rtfText.Find(TextToFind, FindStart, Len(rtfText.Text), RichTextBoxFinds.None)
+        ' Under Mono, Find returns the match without selecting it, so the match is selected here.
+        Dim Found As Integer = rtfText.Find(TextToFind, FindStart, Len(rtfText.Text), RichTextBoxFinds.None)
+        If Found >= 0 Then rtfText.Select(Found, Len(TextToFind))
     End Sub
     Private Sub mnuTextFindNext_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuTextFindNext.Click
         If TextToFind = "" Then
@@ -502,7 +504,8 @@ Public Class Form1
             ' Starts after the current selection, so the same match is not found again.
             FindStart = rtfText.SelectionStart + rtfText.SelectionLength
             rtfText.Focus()
-            rtfText.Find(TextToFind, FindStart, Len(rtfText.Text), RichTextBoxFinds.None)
+            Dim Found As Integer = rtfText.Find(TextToFind, FindStart, Len(rtfText.Text), RichTextBoxFinds.None)
+            If Found >= 0 Then rtfText.Select(Found, Len(TextToFind))
         End If
     End Sub
 #End Region
