@@ -15,6 +15,14 @@ Friend Module Driver
         Using picture As New Bitmap(800, 600)
             picture.Save(Path.Combine(dir, "a.png"), Imaging.ImageFormat.Png)
         End Using
+        ' 40x20, white with a red top-left corner, to tell mirroring and rotation apart.
+        Using picture As New Bitmap(40, 20)
+            Using paint As Graphics = Graphics.FromImage(picture)
+                paint.Clear(Color.White)
+                paint.FillRectangle(Brushes.Red, 0, 0, 10, 5)
+            End Using
+            picture.Save(Path.Combine(dir, "m.png"), Imaging.ImageFormat.Png)
+        End Using
         File.WriteAllText(Path.Combine(dir, "b.txt"), "alpha beta alpha")
         File.WriteAllText(Path.Combine(dir, "c.rtf"), "{\rtf1\ansi {\b Bold} text\par}")
         File.WriteAllBytes(Path.Combine(dir, "d.wav"), Text.Encoding.ASCII.GetBytes("RIFF0000WAVEfmt "))
