@@ -34,6 +34,8 @@ Friend Module Driver
     End Function
 
     Friend Function Open() As Form1
+        ' Without lang.xml in the current folder, Form1's constructor stops on a message box.
+        Assert.True(File.Exists("lang.xml"))
         Dim form As New Form1
         form.Show()
         Application.DoEvents()

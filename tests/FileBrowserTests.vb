@@ -19,4 +19,16 @@ Public Class FileBrowserTests
             Assert.Equal("alpha beta alpha", form.rtfText.Text)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TheDriveListsTheRootAndThePatternFiltersTheFiles()
+        Using form As Form1 = Driver.Open()
+            Driver.Run(form, "drvDrives_SelectedIndexChanged", Nothing, EventArgs.Empty)
+            Assert.Equal(form.drvDrives.Drive, form.dirDirs.Path)
+            Assert.Equal(form.drvDrives.Drive, form.txtPath.Text)
+            form.dirDirs.Path = Driver.Folder
+            form.txtJolly.Text = "*.txt;*.rtf"
+            Assert.Equal(New Object() {"b.txt", "c.rtf"}, form.fleFiles.Items.Cast(Of Object).ToArray())
+        End Using
+    End Sub
 End Class

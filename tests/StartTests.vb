@@ -56,7 +56,7 @@ Public Class StartTests
                 Dim about As frmAbout = Driver.GetField(form, "about")
                 about.Show()
                 Assert.StartsWith("Questo programma", about.lblReg.Text)
-                about.Hide()
+                about.Dispose()
             End Using
         Finally
             If saved Is Nothing Then key.DeleteValue("UILanguage", False) Else key.SetValue("UILanguage", saved)
