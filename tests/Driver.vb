@@ -11,7 +11,7 @@ Friend Module Driver
 
     Private Function MakeSamples() As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), "gartenex-tests")
-        Directory.CreateDirectory(Path.Combine(dir, "sub"))
+        Directory.CreateDirectory(dir)
         Using picture As New Bitmap(800, 600)
             picture.Save(Path.Combine(dir, "a.png"), Imaging.ImageFormat.Png)
         End Using
@@ -33,10 +33,14 @@ Friend Module Driver
         Return Path.Combine(Folder, name)
     End Function
 
-    Friend Function Open() As Form1
-        ' Without lang.xml in the current folder, Form1's constructor stops on a message box.
+    ''' <summary>Form1 as Main creates it: without lang.xml in the current folder its constructor stops on a message box.</summary>
+    Friend Function Create() As Form1
         Assert.True(File.Exists("lang.xml"))
-        Dim form As New Form1
+        Return New Form1
+    End Function
+
+    Friend Function Open() As Form1
+        Dim form As Form1 = Create()
         form.Show()
         Application.DoEvents()
         form.lstFiles.Items.Clear()

@@ -22,7 +22,7 @@ Public Class MenuTests
 
     <Fact>
     Public Sub ExitEndsTheProgramsMessageLoop()
-        Dim form As New Form1
+        Dim form As Form1 = Driver.Create()
         Dim clock As Stopwatch = Stopwatch.StartNew()
         Dim menu As New Timer With {.Interval = 100}
         Dim giveUp As New Timer With {.Interval = 10000}

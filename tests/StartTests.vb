@@ -28,7 +28,7 @@ Public Class StartTests
         Dim original() As String = Environment.GetCommandLineArgs()
         mono_runtime_set_main_args(3, New String() {"GarteNex.exe", """/pics/a b.png""", """/pics/c.txt"""})
         Try
-            Using form As New Form1
+            Using form As Form1 = Driver.Create()
                 form.Show()
                 Assert.Equal(New Object() {"/pics/a b.png", "/pics/c.txt"}, form.lstFiles.Items.Cast(Of Object).ToArray())
                 Assert.Same(form.TabDAD, form.tabFiles.SelectedTab)
