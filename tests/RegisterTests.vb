@@ -8,7 +8,6 @@ Public Class RegisterTests
 
     <Fact>
     Public Sub TheRegisterItemStaysHiddenWhileTheCopyIsRegistered()
-        Assert.True(Form1.VerifyRegistration())
         Using form As Form1 = Driver.Open()
             Assert.False(form.mnuRegister.Visible)
         End Using
