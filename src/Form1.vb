@@ -473,10 +473,14 @@ Public Class Form1
         End Try
     End Sub
     Private Sub mnuImageReflexVert_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuImageReflexVert.Click
+        ' Under Mono, libgdiplus crashes or leaves stale pixels when it turns an Image it has already
+        ' drawn, so each turn here and in tbRotate_Scroll works on a fresh clone put in its place.
+        picPicture.Image = picPicture.Image.Clone
         picPicture.Image.RotateFlip(RotateFlipType.RotateNoneFlipY)
         picPicture.Refresh()
     End Sub
     Private Sub mnuImageReflexOrizz_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuImageReflexOrizz.Click
+        picPicture.Image = picPicture.Image.Clone
         picPicture.Image.RotateFlip(RotateFlipType.RotateNoneFlipX)
         picPicture.Refresh()
     End Sub
@@ -1400,6 +1404,7 @@ Public Class Form1
             Dim OldPicHeight As Integer = picPicture.Height
             picPicture.Height = picPicture.Width
             picPicture.Width = OldPicHeight
+            picPicture.Image = picPicture.Image.Clone
             picPicture.Image.RotateFlip(RotateFlipType.Rotate90FlipNone)
             picPicture.Refresh()
         Else
@@ -1407,6 +1412,7 @@ Public Class Form1
                 Dim OldPicHeight As Integer = picPicture.Height
                 picPicture.Height = picPicture.Width
                 picPicture.Width = OldPicHeight
+                picPicture.Image = picPicture.Image.Clone
                 picPicture.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
                 picPicture.Refresh()
             End If

@@ -15,14 +15,17 @@ Friend Module Driver
         Using picture As New Bitmap(800, 600)
             picture.Save(Path.Combine(dir, "a.png"), Imaging.ImageFormat.Png)
         End Using
-        ' 40x20, white with a red top-left corner, to tell mirroring and rotation apart.
-        Using picture As New Bitmap(40, 20)
-            Using paint As Graphics = Graphics.FromImage(picture)
-                paint.Clear(Color.White)
-                paint.FillRectangle(Brushes.Red, 0, 0, 10, 5)
+        ' 40x20, white with a red top-left corner, to tell mirroring and rotation apart: m.png with
+        ' an alpha channel (32 bpp), m24.png without (24 bpp).
+        For Each format As Imaging.PixelFormat In {Imaging.PixelFormat.Format32bppArgb, Imaging.PixelFormat.Format24bppRgb}
+            Using picture As New Bitmap(40, 20, format)
+                Using paint As Graphics = Graphics.FromImage(picture)
+                    paint.Clear(Color.White)
+                    paint.FillRectangle(Brushes.Red, 0, 0, 10, 5)
+                End Using
+                picture.Save(Path.Combine(dir, If(format = Imaging.PixelFormat.Format24bppRgb, "m24.png", "m.png")), Imaging.ImageFormat.Png)
             End Using
-            picture.Save(Path.Combine(dir, "m.png"), Imaging.ImageFormat.Png)
-        End Using
+        Next
         File.WriteAllText(Path.Combine(dir, "b.txt"), "alpha beta alpha")
         File.WriteAllText(Path.Combine(dir, "c.rtf"), "{\rtf1\ansi {\b Bold} text\par}")
         File.WriteAllBytes(Path.Combine(dir, "d.wav"), Text.Encoding.ASCII.GetBytes("RIFF0000WAVEfmt "))

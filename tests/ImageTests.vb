@@ -3,42 +3,55 @@ Public Class ImageTests
         Return CType(picture, Bitmap).GetPixel(x, y).ToArgb = Color.Red.ToArgb
     End Function
 
-    <Fact>
-    Public Sub MirrorAndFlipTurnThePictureOver()
+    ''' <summary>Opens a picture and lets the picture box paint it, as the running program does.</summary>
+    Private Shared Sub OpenAndPaint(ByVal form As Form1, ByVal name As String)
+        Driver.EnterPath(form, Driver.Sample(name))
+        form.Refresh()
+        Application.DoEvents()
+        Assert.Equal(If(name = "m24.png", Imaging.PixelFormat.Format24bppRgb, Imaging.PixelFormat.Format32bppArgb), form.picPicture.Image.PixelFormat)
+    End Sub
+
+    <Theory>
+    <InlineData("m.png")>
+    <InlineData("m24.png")>
+    Public Sub MirrorAndFlipTurnAPaintedPictureOverOneAfterTheOther(ByVal name As String)
         Using form As Form1 = Driver.Open()
-            Driver.EnterPath(form, Driver.Sample("m.png"))
+            OpenAndPaint(form, name)
             Driver.Run(form, "mnuImageReflexOrizz_Click", Nothing, EventArgs.Empty)
             Assert.True(Red(form.picPicture.Image, 39, 0))
             Assert.False(Red(form.picPicture.Image, 0, 0))
-            ' Each on a freshly opened picture: here, unlike in the running program, libgdiplus
-            ' does not apply a second, different flip to a picture already painted and flipped.
-            Driver.EnterPath(form, Driver.Sample("m.png"))
             Driver.Run(form, "mnuImageReflexVert_Click", Nothing, EventArgs.Empty)
+            Assert.True(Red(form.picPicture.Image, 39, 19))
+            Assert.False(Red(form.picPicture.Image, 39, 0))
+            Driver.Run(form, "mnuImageReflexOrizz_Click", Nothing, EventArgs.Empty)
             Assert.True(Red(form.picPicture.Image, 0, 19))
-            Assert.False(Red(form.picPicture.Image, 0, 0))
+            Assert.False(Red(form.picPicture.Image, 39, 19))
         End Using
     End Sub
 
-    <Fact>
-    Public Sub RotationTurnsAQuarterEachWayAtMostTwiceAndTheTrackBarFollows()
+    <Theory>
+    <InlineData("m.png")>
+    <InlineData("m24.png")>
+    Public Sub RotationTurnsAPaintedPictureAQuarterEachWayAtMostTwiceAndTheTrackBarFollows(ByVal name As String)
         Using form As Form1 = Driver.Open()
-            Driver.EnterPath(form, Driver.Sample("m.png"))
+            OpenAndPaint(form, name)
             Dim size As Size = form.picPicture.Size
+            Driver.Run(form, "mnuImageReflexVert_Click", Nothing, EventArgs.Empty)
             Driver.Run(form, "mnuImageRotate270_Click", Nothing, EventArgs.Empty)
             Assert.Equal(3, form.tbRotate.Value)
             Assert.Equal(New Size(20, 40), form.picPicture.Image.Size)
-            Assert.True(Red(form.picPicture.Image, 19, 0))
+            Assert.True(Red(form.picPicture.Image, 0, 0))
             Assert.Equal(New Size(size.Height, size.Width), form.picPicture.Size)
             form.tbRotate.Value = 2
             Driver.Run(form, "tbRotate_Scroll", Nothing, EventArgs.Empty)
-            Assert.True(Red(form.picPicture.Image, 0, 0))
+            Assert.True(Red(form.picPicture.Image, 0, 19))
             Assert.Equal(size, form.picPicture.Size)
             For turn As Integer = 1 To 3
                 Driver.Run(form, "mnuImageRotate90_Click", Nothing, EventArgs.Empty)
             Next
             Assert.Equal(0, form.tbRotate.Value)
             Assert.Equal(New Size(40, 20), form.picPicture.Image.Size)
-            Assert.True(Red(form.picPicture.Image, 39, 19))
+            Assert.True(Red(form.picPicture.Image, 39, 0))
         End Using
     End Sub
 
