@@ -70,7 +70,7 @@ Public Class Form1
     End Enum
 
     Private TextToFind As String ' Text to search
-    Private FindStart As Long = 1 ' From where start search
+    Private FindStart As Long = 0 ' From where start search
     Private AllHidden As Boolean = False ' Are files hidden?
 
     ' Variables to manage the show opening
@@ -395,6 +395,9 @@ Public Class Form1
                 If ViewFileMode = ViewMode.RTFText Then
                     Try
                         rtfText.ResetText()
+                        ' Windows refuses a file that does not begin with {\rtf; Mono's RichTextBox reads
+                        ' any file as RTF, so such a file is refused here to reach the plain-text try.
+                        If Not IO.File.ReadAllText(FileInView).StartsWith("{\rtf", StringComparison.Ordinal) Then Throw New ArgumentException
                         rtfText.LoadFile(FileInView, RichTextBoxStreamType.RichText)
                         FileInViewType = ViewTypes.RTF
                         ShowControl(rtfText)

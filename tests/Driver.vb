@@ -26,7 +26,7 @@ Friend Module Driver
                 picture.Save(Path.Combine(dir, If(format = Imaging.PixelFormat.Format24bppRgb, "m24.png", "m.png")), Imaging.ImageFormat.Png)
             End Using
         Next
-        File.WriteAllText(Path.Combine(dir, "b.txt"), "alpha beta alpha")
+        File.WriteAllText(Path.Combine(dir, "b.txt"), "alpha beta" & vbLf & "alpha")
         File.WriteAllText(Path.Combine(dir, "c.rtf"), "{\rtf1\ansi {\b Bold} text\par}")
         File.WriteAllBytes(Path.Combine(dir, "d.wav"), Text.Encoding.ASCII.GetBytes("RIFF0000WAVEfmt "))
         Return dir

@@ -16,7 +16,7 @@ Public Class FileBrowserTests
             form.fleFiles.SelectedItem = "b.txt"
             Assert.Equal(Driver.Sample("b.txt"), form.txtPath.Text)
             Assert.True(form.rtfText.Visible)
-            Assert.Equal("alpha beta alpha", form.rtfText.Text)
+            Assert.Equal("alpha beta" & vbLf & "alpha", form.rtfText.Text)
         End Using
     End Sub
 

@@ -52,12 +52,15 @@ Public Class ViewTests
     End Sub
 
     <Fact>
-    Public Sub AnRtfFileIsShownFormattedWithItsCharactersCounted()
+    Public Sub AnRtfFileIsShownFormattedAndAPlainTextFileWithItsLinesBothWithTheirCharactersCounted()
         Using form As Form1 = Driver.Open()
             Driver.EnterPath(form, Driver.Sample("c.rtf"))
             Assert.True(form.rtfText.Visible)
             Assert.Equal("Bold text", form.rtfText.Text.Trim)
             Assert.StartsWith("RTF (" & form.rtfText.TextLength & " characters)", form.StatusBarPanel1.Text)
+            Driver.EnterPath(form, Driver.Sample("b.txt"))
+            Assert.Equal(New String() {"alpha beta", "alpha"}, form.rtfText.Lines)
+            Assert.StartsWith("Text (" & form.rtfText.TextLength & " characters)", form.StatusBarPanel1.Text)
         End Using
     End Sub
 
@@ -85,14 +88,24 @@ Public Class ViewTests
     End Sub
 
     <Fact>
-    Public Sub FindNextSelectsEachMatchInTurn()
+    Public Sub FindSelectsAMatchAtTheVeryStartAndFindNextEachOneAfterIt()
         Using form As Form1 = Driver.Open()
             Driver.EnterPath(form, Driver.Sample("b.txt"))
             Driver.Run(form, "mnuText_Popup", Nothing, EventArgs.Empty)
             Assert.True(form.mnuTextFind.Enabled)
-            form.GetType().GetField("TextToFind", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(form, "alpha")
-            Driver.Run(form, "mnuTextFindNext_Click", Nothing, EventArgs.Empty)
+            ' Answers the input box with "alpha" once it is open.
+            Dim answer As New Timer With {.Interval = 200}
+            AddHandler answer.Tick, Sub()
+                                        Dim box As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+                                        If box Is form Then Exit Sub
+                                        answer.Stop()
+                                        box.Controls.OfType(Of TextBox).Single().Text = "alpha"
+                                        box.AcceptButton.PerformClick()
+                                    End Sub
+            answer.Start()
+            Driver.Run(form, "mnuTextFind_Click", Nothing, EventArgs.Empty)
             Assert.Equal(0, form.rtfText.SelectionStart)
+            Assert.Equal("alpha", form.rtfText.SelectedText)
             Driver.Run(form, "mnuTextFindNext_Click", Nothing, EventArgs.Empty)
             Assert.Equal(11, form.rtfText.SelectionStart)
             Assert.Equal("alpha", form.rtfText.SelectedText)
