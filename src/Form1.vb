@@ -582,7 +582,7 @@ Public Class Form1
     Private Sub mnuFileApri_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileApri.Click
         Try
             ' Opens the path with the shell's associated program; failures are ignored.
-            System.Diagnostics.Process.Start(txtPath.Text)
+            Process.Start(txtPath.Text)
         Catch ex As Exception
             Exit Sub
         End Try

@@ -59,6 +59,24 @@ Friend Module Driver
         Return target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target)
     End Function
 
+    ''' <summary>An executable script that writes its first argument down in name.seen.</summary>
+    Friend Function Recorder(ByVal name As String) As String
+        Dim script As String = Sample(name)
+        File.WriteAllText(script, "#!/bin/sh" & vbLf & "printf '%s' ""$1"" > ""$0.part"" && mv ""$0.part"" ""$0.seen""" & vbLf)
+        File.Delete(script & ".seen")
+        Shell("chmod +x " & script, AppWinStyle.Hide, True)
+        Return script
+    End Function
+
+    ''' <summary>What the recorder was handed, once it has run (ten seconds at the most).</summary>
+    Friend Function Recorded(ByVal script As String) As String
+        For wait As Integer = 1 To 100
+            If File.Exists(script & ".seen") Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Return File.ReadAllText(script & ".seen")
+    End Function
+
     ''' <summary>Types a path in the path box and presses Enter.</summary>
     Friend Sub EnterPath(ByVal form As Form1, ByVal text As String)
         form.txtPath.Text = text

@@ -1,10 +1,24 @@
 Public Class MenuTests
+    ''' <summary>Runs the action with a recording xdg-open first on PATH; returns what reached it.</summary>
+    Private Shared Function Opened(ByVal action As Action) As String
+        Dim path As String = Environment.GetEnvironmentVariable("PATH")
+        Dim opener As String = Driver.Recorder("xdg-open")
+        Environment.SetEnvironmentVariable("PATH", Driver.Folder & ":" & path)
+        Try
+            action()
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path)
+        End Try
+        Return Driver.Recorded(opener)
+    End Function
+
     <Fact>
-    Public Sub OpenHandsAMissingFileToTheDesktopAndCatchesTheFailure()
+    Public Sub OpenHandsTheFileToTheDesktopOpener()
+        Dim file As String = Driver.Sample("open me.dat")
+        IO.File.WriteAllText(file, "x")
         Using form As Form1 = Driver.Open()
-            form.txtPath.Text = Driver.Sample("missing.png")
-            Driver.Run(form, "mnuFileApri_Click", Nothing, EventArgs.Empty)
-            Assert.True(form.Visible)
+            form.txtPath.Text = file
+            Assert.Equal(file, Opened(Sub() Driver.Run(form, "mnuFileApri_Click", Nothing, EventArgs.Empty)))
         End Using
     End Sub
 
@@ -40,30 +54,23 @@ Public Class MenuTests
 
     <Fact>
     Public Sub UsageOpensTheHelpFileBesideTheProgramInTheHelpViewer()
-        Dim viewer As String = Driver.Sample("viewer.sh")
-        IO.File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "printf '%s' ""$1"" > ""$0.seen""" & vbLf)
-        IO.File.Delete(viewer & ".seen")
-        Shell("chmod +x " & viewer, AppWinStyle.Hide, True)
+        Dim viewer As String = Driver.Recorder("viewer.sh")
         Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
         Using form As Form1 = Driver.Open()
             Driver.Run(form, "mnuHelpGuide_Click", Nothing, EventArgs.Empty)
         End Using
-        For wait As Integer = 1 To 100
-            If IO.File.Exists(viewer & ".seen") Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Assert.Equal(IO.Path.Combine(Application.StartupPath, "sfx5help.chm"), IO.File.ReadAllText(viewer & ".seen"))
+        Assert.Equal(IO.Path.Combine(Application.StartupPath, "sfx5help.chm"), Driver.Recorded(viewer))
         Assert.True(IO.File.Exists(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Form1).Assembly.Location), "sfx5help.chm")))
     End Sub
 
     <Fact>
-    Public Sub AboutOpensHidesOnOkOrCloseAndOpensAgain()
+    Public Sub AboutOpensItsLinkHidesOnOkOrCloseAndOpensAgain()
         Using form As Form1 = Driver.Open()
             Dim about As frmAbout = Driver.GetField(form, "about")
             Driver.Run(form, "mnuHelpInfo_Click", Nothing, EventArgs.Empty)
             Assert.True(about.Visible)
             Assert.StartsWith("This program", about.lblReg.Text)
-            Assert.Equal("http://www.vendor.example", about.lblURL.Text)
+            Assert.Equal("http://www.vendor.example", Opened(Sub() Driver.Run(about, "lblURL_LinkClicked", Nothing, Nothing)))
             about.btnOK.PerformClick()
             Assert.False(about.Visible)
             Driver.Run(form, "mnuHelpInfo_Click", Nothing, EventArgs.Empty)
