@@ -592,7 +592,6 @@ Partial Class Form1
         '
         Me.cmbLang.Dock = System.Windows.Forms.DockStyle.Right
         Me.cmbLang.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbLang.ItemHeight = 13
         Me.cmbLang.Location = New System.Drawing.Point(555, 5)
         Me.cmbLang.Name = "cmbLang"
         Me.cmbLang.Size = New System.Drawing.Size(96, 21)

@@ -1,5 +1,6 @@
 Imports System.IO
 Imports System.Reflection
+Imports Microsoft.Win32
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -36,14 +37,21 @@ Friend Module Driver
         Return Path.Combine(Folder, name)
     End Function
 
-    ''' <summary>Form1 as Main creates it: without lang.xml in the current folder its constructor stops on a message box.</summary>
-    Friend Function Create() As Form1
+    ''' <summary>Where Form1 saves the chosen language.</summary>
+    Friend ReadOnly Settings As RegistryKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\\Fenrara\\FileXplorer")
+
+    ''' <summary>
+    ''' Form1 as Main creates it, with no language saved, as on a first start, unless keepLanguage;
+    ''' without lang.xml in the current folder its constructor stops on a message box.
+    ''' </summary>
+    Friend Function Create(Optional ByVal keepLanguage As Boolean = False) As Form1
         Assert.True(File.Exists("lang.xml"))
+        If Not keepLanguage Then Settings.DeleteValue("UILanguage", False)
         Return New Form1
     End Function
 
-    Friend Function Open() As Form1
-        Dim form As Form1 = Create()
+    Friend Function Open(Optional ByVal keepLanguage As Boolean = False) As Form1
+        Dim form As Form1 = Create(keepLanguage)
         form.Show()
         Application.DoEvents()
         form.lstFiles.Items.Clear()

@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 Public Class StartTests
     Private Declare Sub mono_runtime_set_main_args Lib "__Internal" (ByVal argc As Integer, ByVal argv() As String)
 
@@ -40,29 +38,20 @@ Public Class StartTests
 
     <Fact>
     Public Sub AChosenLanguageRelabelsTheWindowAndIsSavedForTheNextStartAndTheAboutBox()
-        Dim key As RegistryKey = Registry.CurrentUser.CreateSubKey("SOFTWARE\\Fenrara\\FileXplorer")
-        Dim saved As Object = key.GetValue("UILanguage")
-        Try
-            Using form As Form1 = Driver.Open()
-                form.cmbLang.SelectedItem = "it"
-                Driver.Run(form, "cmbUICulture_SelectionChangeCommitted", form.cmbLang, EventArgs.Empty)
-                Assert.Equal("&Esci", form.mnuExit.Text)
-                Assert.Equal("Trascina qui i file", form.lblError.Text)
-            End Using
-            Assert.Equal("it", key.GetValue("UILanguage"))
-            Using form As Form1 = Driver.Open()
-                Assert.Equal("it", form.cmbLang.Text)
-                Assert.Equal("&Visualizza", form.mnuView.Text)
-                Dim about As frmAbout = Driver.GetField(form, "about")
-                about.Show()
-                Assert.StartsWith("Questo programma", about.lblReg.Text)
-                about.Dispose()
-            End Using
-        Finally
-            If saved Is Nothing Then key.DeleteValue("UILanguage", False) Else key.SetValue("UILanguage", saved)
-        End Try
         Using form As Form1 = Driver.Open()
-            Assert.Equal("&Exit", form.mnuExit.Text)
+            form.cmbLang.SelectedItem = "it"
+            Driver.Run(form, "cmbUICulture_SelectionChangeCommitted", form.cmbLang, EventArgs.Empty)
+            Assert.Equal("&Esci", form.mnuExit.Text)
+            Assert.Equal("Trascina qui i file", form.lblError.Text)
+        End Using
+        Assert.Equal("it", Driver.Settings.GetValue("UILanguage"))
+        Using form As Form1 = Driver.Open(keepLanguage:=True)
+            Assert.Equal("it", form.cmbLang.Text)
+            Assert.Equal("&Visualizza", form.mnuView.Text)
+            Dim about As frmAbout = Driver.GetField(form, "about")
+            about.Show()
+            Assert.StartsWith("Questo programma", about.lblReg.Text)
+            about.Dispose()
         End Using
     End Sub
 End Class
