@@ -36,8 +36,8 @@ Public Class Form1
         Try
             ' With no resolver, loading lang.xml fetches no external DTDs or entities.
             Doc.XmlResolver = Nothing
-            ' A relative name, so it resolves against the current working directory.
-            Doc.Load(XMLFilePath)
+            ' Read beside the program's assembly, whatever the current working directory.
+            Doc.Load(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Form1).Assembly.Location), XMLFilePath))
             ' Nav is set only when the load succeeds, and every string lookup goes through it.
             Nav = Doc.CreateNavigator()
         Catch ex As Exception

@@ -42,10 +42,10 @@ Friend Module Driver
 
     ''' <summary>
     ''' Form1 as Main creates it, with no language saved, as on a first start, unless keepLanguage;
-    ''' without lang.xml in the current folder its constructor stops on a message box.
+    ''' without lang.xml beside the program its constructor stops on a message box.
     ''' </summary>
     Friend Function Create(Optional ByVal keepLanguage As Boolean = False) As Form1
-        Assert.True(File.Exists("lang.xml"))
+        Assert.True(File.Exists(Path.Combine(Path.GetDirectoryName(GetType(Form1).Assembly.Location), "lang.xml")))
         If Not keepLanguage Then Settings.DeleteValue("UILanguage", False)
         Return New Form1
     End Function

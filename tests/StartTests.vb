@@ -19,6 +19,27 @@ Public Class StartTests
             Assert.Equal("10%", form.cmbZoom.Items(17))
             Assert.Equal("100%", form.cmbZoom.Text)
         End Using
+        ' Started from another folder it still finds lang.xml; a timer closes the message box that
+        ' a failed read would show.
+        Dim started As String = Environment.CurrentDirectory
+        Dim boxes As Integer = 0
+        Dim closer As New Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    boxes += 1
+                                    If Application.OpenForms.Count > 0 Then Application.OpenForms(Application.OpenForms.Count - 1).Close()
+                                End Sub
+        Environment.CurrentDirectory = Driver.Folder
+        closer.Start()
+        Try
+            Using form As Form1 = Driver.Create()
+                closer.Stop()
+                Assert.Equal("&File", form.mnuFile.Text)
+            End Using
+        Finally
+            closer.Stop()
+            Environment.CurrentDirectory = started
+        End Try
+        Assert.Equal(0, boxes)
     End Sub
 
     <Fact>
