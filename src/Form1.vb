@@ -1020,7 +1020,7 @@ Public Class Form1
     Private Sub btnUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUp.Click
         Dim sel As Integer, tmp1, tmp2 As Object
         sel = lstFiles.SelectedIndex
-        If sel = 0 Then Exit Sub
+        If sel <= 0 Then Exit Sub
         tmp1 = lstFiles.SelectedItem
         tmp2 = lstFiles.Items.Item(sel - 1)
         Dim swap As Object = tmp2
@@ -1034,7 +1034,7 @@ Public Class Form1
     Private Sub btnDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDown.Click
         Dim sel As Integer, tmp1, tmp2 As Object
         sel = lstFiles.SelectedIndex
-        If sel = lstFiles.Items.Count - 1 Then Exit Sub
+        If sel < 0 Or sel = lstFiles.Items.Count - 1 Then Exit Sub
         tmp1 = lstFiles.SelectedItem
         tmp2 = lstFiles.Items.Item(sel + 1)
         Dim swap As Object = tmp2

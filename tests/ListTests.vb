@@ -26,6 +26,10 @@ Public Class ListTests
     Public Sub UpDownAndDeleteMoveAndRemoveTheSelectedFileAndReselect()
         Using form As Form1 = Driver.Open()
             form.lstFiles.Items.AddRange(New Object() {"x1", "x2", "x3"})
+            ' With nothing selected, Up and Down leave the list alone.
+            Driver.Run(form, "btnUp_Click", Nothing, EventArgs.Empty)
+            Driver.Run(form, "btnDown_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(New Object() {"x1", "x2", "x3"}, Items(form))
             form.lstFiles.SelectedIndex = 1
             Driver.Run(form, "btnUp_Click", Nothing, EventArgs.Empty)
             Assert.Equal(New Object() {"x2", "x1", "x3"}, Items(form))
