@@ -968,6 +968,7 @@ Public Class Form1
         Dim enableCndition As Boolean = _
              IIf(FileInViewType = ViewTypes.NoneSelected Or _
                  FileInViewType = ViewTypes.Text Or _
+                 FileInViewType = ViewTypes.RTF Or _
                  FileInViewType = ViewTypes.ForcedText Or _
                  FileInViewType = ViewTypes.Multimedia, False, True)
         mnuImageReflex.Enabled = enableCndition

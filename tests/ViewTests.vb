@@ -58,6 +58,8 @@ Public Class ViewTests
             Assert.True(form.rtfText.Visible)
             Assert.Equal("Bold text", form.rtfText.Text.Trim)
             Assert.StartsWith("RTF (" & form.rtfText.TextLength & " characters)", form.StatusBarPanel1.Text)
+            Driver.Run(form, "mnuImage_Popup", Nothing, EventArgs.Empty)
+            Assert.False(form.mnuImageReflex.Enabled)
             Driver.EnterPath(form, Driver.Sample("b.txt"))
             Assert.Equal(New String() {"alpha beta", "alpha"}, form.rtfText.Lines)
             Assert.StartsWith("Text (" & form.rtfText.TextLength & " characters)", form.StatusBarPanel1.Text)
