@@ -311,7 +311,7 @@ Public Class Form1
                 Dim FileToverify As New FileInfo(FileInView)
 
                 ' Verify if is a folder
-                If FileToverify.Attributes = FileAttributes.Directory Then
+                If IO.Directory.Exists(FileInView) Then
                     ShowMessage(ObtainStringLang("strFolder"))
                     FileInViewType = ViewTypes.NoneSelected
                     DisplayFileProperties(FileInView)
@@ -534,7 +534,7 @@ Public Class Form1
         Try 'Tries to obtain file info
             Dim FileInViewInfo As New FileInfo(File)
 
-            If FileInViewInfo.Attributes = FileAttributes.Directory Then
+            If IO.Directory.Exists(File) Then
                 Me.StatusBarPanel1.Text = " "
                 Me.StatusBarPanel2.Text = " "
                 ' A folder has no length, so the type and size panels get a blank.

@@ -5,10 +5,13 @@ Public Class ViewTests
             Driver.EnterPath(form, Driver.Sample("b.txt"))
             Assert.Equal(Driver.Sample("b.txt"), form.lstFiles.Items(0))
             Assert.True(form.rtfText.Visible)
-            Driver.EnterPath(form, Driver.Folder)
+            ' A folder whose name begins with a dot, which Mono marks Hidden as well as Directory.
+            Dim folder As String = IO.Directory.CreateDirectory(Driver.Sample(".kept")).FullName
+            Driver.EnterPath(form, folder)
             Assert.Same(form.TabFB, form.tabFiles.SelectedTab)
-            Assert.Equal(Driver.Folder, form.dirDirs.Path)
+            Assert.Equal(folder, form.dirDirs.Path)
             Assert.Equal("This is a folder: its files are in the File Browser.", form.lblError.Text)
+            Assert.Equal((IO.FileAttributes.Directory Or IO.FileAttributes.Hidden).ToString, form.StatusBarPanel3.Text)
             Assert.True(form.chkShowFiles.Checked)
             Driver.EnterPath(form, Driver.Sample("missing.png"))
             Assert.Equal("The file does not exist.", form.lblError.Text)
