@@ -377,7 +377,10 @@ Public Class Form1
                     OldtbRotateValue = 2
                     cmbZoom.SelectedIndex = 8
                     ' Tries to open Image
+                    Dim OldImage As Image = picPicture.Image
                     picPicture.Image = Image.FromFile(FileInView)
+                    ' Releases the previous picture and the file it holds open.
+                    If OldImage IsNot Nothing Then OldImage.Dispose()
                     FileInViewType = ViewTypes.Image
                     ShowControl(pnlPicture)
                     Fit()
@@ -477,13 +480,18 @@ Public Class Form1
     End Sub
     Private Sub mnuImageReflexVert_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuImageReflexVert.Click
         ' Under Mono, libgdiplus crashes or leaves stale pixels when it turns an Image it has already
-        ' drawn, so each turn here and in tbRotate_Scroll works on a fresh clone put in its place.
-        picPicture.Image = picPicture.Image.Clone
+        ' drawn, so each turn here and in tbRotate_Scroll works on a fresh clone put in its place,
+        ' and the drawn one is released.
+        Dim Drawn As Image = picPicture.Image
+        picPicture.Image = Drawn.Clone
+        Drawn.Dispose()
         picPicture.Image.RotateFlip(RotateFlipType.RotateNoneFlipY)
         picPicture.Refresh()
     End Sub
     Private Sub mnuImageReflexOrizz_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuImageReflexOrizz.Click
-        picPicture.Image = picPicture.Image.Clone
+        Dim Drawn As Image = picPicture.Image
+        picPicture.Image = Drawn.Clone
+        Drawn.Dispose()
         picPicture.Image.RotateFlip(RotateFlipType.RotateNoneFlipX)
         picPicture.Refresh()
     End Sub
@@ -1408,7 +1416,9 @@ Public Class Form1
             Dim OldPicHeight As Integer = picPicture.Height
             picPicture.Height = picPicture.Width
             picPicture.Width = OldPicHeight
-            picPicture.Image = picPicture.Image.Clone
+            Dim Drawn As Image = picPicture.Image
+            picPicture.Image = Drawn.Clone
+            Drawn.Dispose()
             picPicture.Image.RotateFlip(RotateFlipType.Rotate90FlipNone)
             picPicture.Refresh()
         Else
@@ -1416,7 +1426,9 @@ Public Class Form1
                 Dim OldPicHeight As Integer = picPicture.Height
                 picPicture.Height = picPicture.Width
                 picPicture.Width = OldPicHeight
-                picPicture.Image = picPicture.Image.Clone
+                Dim Drawn As Image = picPicture.Image
+                picPicture.Image = Drawn.Clone
+                Drawn.Dispose()
                 picPicture.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
                 picPicture.Refresh()
             End If

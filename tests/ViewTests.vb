@@ -34,6 +34,10 @@ Public Class ViewTests
             Assert.Equal(info.Attributes.ToString, form.StatusBarPanel3.Text)
             Assert.Equal(info.CreationTime.ToString, form.StatusBarPanel4.Text)
             Assert.Equal(info.LastWriteTime.ToString, form.StatusBarPanel6.Text)
+            ' The next picture releases this one.
+            Dim first As Image = form.picPicture.Image
+            Driver.EnterPath(form, Driver.Sample("m.png"))
+            Assert.Throws(Of ArgumentException)(Function() first.Width)
         End Using
     End Sub
 
