@@ -54,7 +54,7 @@ Public Class Form1
     ' Information about this application
     Friend Const AppName As String = "Fenrara FileXplorer 5"
     Private Declare Function FindWindowEx Lib "user32" Alias "FindWindowExA" (ByVal hWnd1 As Long, ByVal hWnd2 As Long, ByVal lpsz1 As String, ByVal lpsz2 As String) As Long
-    Private Declare Function SHAutoComplete Lib "Shlwapi.dll" (ByVal hWndEdit As Long, ByVal dwFlags As Long) As Long
+    Private Declare Function SHAutoComplete Lib "Shlwapi.dll" (ByVal hWndEdit As IntPtr, ByVal dwFlags As Integer) As Integer
     Private Declare Function ExtractIconEx Lib "shell32.dll" Alias "ExtractIconExA" (ByVal lpszFile As String, ByVal nIconIndex As Integer, <Out()> ByRef phiconLarge As IntPtr, <Out()> ByRef phiconSmall As IntPtr, ByVal nIcons As Integer) As Integer
     Public Declare Auto Function ExtractIcon Lib "shell32" Alias "ExtractIcon" (ByVal hInstance As IntPtr, ByVal lpszExeFileName As String, ByVal nIconIndex As Integer) As IntPtr
     ''' <summary>
@@ -150,7 +150,7 @@ Public Class Form1
             ' Places the window 10 pixels in from the right of the working area. For example, a
             ' width of 1920 gives Left = 1920 - 410 = 1510.
             Me.Left = (SystemInformation.WorkingArea.Width - (Me.Width + 10))
-            SHAutoComplete(Me.txtPath.Handle.ToInt64, SaisieSemiAuto.SHACF_FILESYSTEM) ' activate AutoComplete for TxtPath
+            SHAutoComplete(Me.txtPath.Handle, SaisieSemiAuto.SHACF_FILESYSTEM) ' activate AutoComplete for TxtPath
             Me.AllowDrop = True
             Me.lblError.AllowDrop = True
             Me.picPicture.AllowDrop = True

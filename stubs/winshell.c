@@ -1,7 +1,7 @@
 /* Stand-in for the Windows shell (Shlwapi.dll and shell32.dll), which Mono cannot load here.
    Only the two functions Form1 calls: SHAutoComplete does nothing, ExtractIconExA finds no icons.
    The build compiles it to libwinshell.so; GarteNex.exe.config maps both DLL names to it. */
-long long SHAutoComplete(long long hWndEdit, long long dwFlags)
+int SHAutoComplete(void *hWndEdit, unsigned int dwFlags)
 {
     return 0; /* S_OK */
 }
