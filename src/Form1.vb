@@ -697,7 +697,7 @@ Public Class Form1
             End If
 
             ' Add to the list if not present
-            If lstFiles.FindString(txtPath.Text) = -1 Then
+            If lstFiles.FindStringExact(txtPath.Text) = -1 Then
                 If (Not VerifyRegistration()) AndAlso (lstFiles.Items.Count >= 10) Then
                     ShowRegistrationMessage()
                     Exit Sub
@@ -751,10 +751,10 @@ Public Class Form1
 
             ' If is selected only one file open the file in fileview
             If nFiles = 1 Then
-                ' FindString returns the first item beginning with this path, which may be an
-                ' earlier entry sharing the prefix. Selecting it raises SelectedIndexChanged,
+                ' FindStringExact returns the first item equal to this path, which may be an
+                ' earlier entry of the same file. Selecting it raises SelectedIndexChanged,
                 ' which opens the file.
-                lstFiles.SetSelected(lstFiles.FindString(files(0)), True)
+                lstFiles.SetSelected(lstFiles.FindStringExact(files(0)), True)
             Else
                 ' If is a BIG "drop" from the explorer, show the files panel
                 If nFiles > 1 Then ShowFiles(True)
@@ -1480,7 +1480,7 @@ Public Class Form1
         iReaded = ExtractIconEx(FileInView, -1, icon16x16, nIcon, -1)
         If iReaded > 0 Then
             Dim Counter As Integer = 0
-            For i As Integer = 0 To iReaded
+            For i As Integer = 0 To iReaded - 1
                 ExtractIconEx(FileInView, i, icon16x16, nIcon, 1)
                 If Not icon16x16.Equals(IntPtr.Zero) Then
                     Dim ic As Icon = Icon.FromHandle(nIcon)
@@ -1542,14 +1542,14 @@ Public Class Form1
 #End Region
 
     ''' <summary>
-    ''' The form fades to 30% when focus leaves it and returns to full opacity when focus comes
-    ''' back.
+    ''' The form fades to 30% when another window is activated and returns to full opacity when it
+    ''' is activated again.
     ''' </summary>
-    Private Sub Form1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Leave
+    Private Sub Form1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
         Opacity = 0.3
     End Sub
 
-    Private Sub Form1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Enter
+    Private Sub Form1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         Opacity = 1
     End Sub
 End Class
