@@ -479,6 +479,10 @@ Public Class Form1
         End Try
     End Sub
     Private Sub mnuImageReflexVert_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuImageReflexVert.Click
+        ' Windows raises the Image menu's Popup before a shortcut, and runs it only while the menu
+        ' enables it; Mono does neither, so both are done here.
+        mnuImage_Popup(sender, e)
+        If Not mnuImageReflex.Enabled Then Exit Sub
         ' Under Mono, libgdiplus crashes or leaves stale pixels when it turns an Image it has already
         ' drawn, so each turn here and in tbRotate_Scroll works on a fresh clone put in its place,
         ' and the drawn one is released.
@@ -489,6 +493,8 @@ Public Class Form1
         picPicture.Refresh()
     End Sub
     Private Sub mnuImageReflexOrizz_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuImageReflexOrizz.Click
+        mnuImage_Popup(sender, e)
+        If Not mnuImageReflex.Enabled Then Exit Sub
         Dim Drawn As Image = picPicture.Image
         picPicture.Image = Drawn.Clone
         Drawn.Dispose()

@@ -67,6 +67,9 @@ Public Class ViewTests
             Assert.StartsWith("RTF (" & form.rtfText.TextLength & " characters)", form.StatusBarPanel1.Text)
             Driver.Run(form, "mnuImage_Popup", Nothing, EventArgs.Empty)
             Assert.False(form.mnuImageReflex.Enabled)
+            ' Its shortcut, with no picture ever shown, does nothing either.
+            Driver.Run(form, "mnuImageReflexVert_Click", Nothing, EventArgs.Empty)
+            Assert.Null(form.picPicture.Image)
             Driver.EnterPath(form, Driver.Sample("b.txt"))
             Assert.Equal(New String() {"alpha beta", "alpha"}, form.rtfText.Lines)
             Assert.StartsWith("Text (" & form.rtfText.TextLength & " characters)", form.StatusBarPanel1.Text)
