@@ -478,26 +478,28 @@ Public Class Form1
         Catch
         End Try
     End Sub
+    ''' <summary>
+    ''' Under Mono, libgdiplus crashes or leaves stale pixels when it turns an Image it has already
+    ''' drawn, so each turn works on a fresh clone put in its place, and the drawn one is released.
+    ''' </summary>
+    Private Sub CloneShownPicture()
+        Dim Drawn As Image = picPicture.Image
+        picPicture.Image = Drawn.Clone
+        Drawn.Dispose()
+    End Sub
     Private Sub mnuImageReflexVert_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuImageReflexVert.Click
         ' Windows raises the Image menu's Popup before a shortcut, and runs it only while the menu
         ' enables it; Mono does neither, so both are done here.
         mnuImage_Popup(sender, e)
         If Not mnuImageReflex.Enabled Then Exit Sub
-        ' Under Mono, libgdiplus crashes or leaves stale pixels when it turns an Image it has already
-        ' drawn, so each turn here and in tbRotate_Scroll works on a fresh clone put in its place,
-        ' and the drawn one is released.
-        Dim Drawn As Image = picPicture.Image
-        picPicture.Image = Drawn.Clone
-        Drawn.Dispose()
+        CloneShownPicture()
         picPicture.Image.RotateFlip(RotateFlipType.RotateNoneFlipY)
         picPicture.Refresh()
     End Sub
     Private Sub mnuImageReflexOrizz_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuImageReflexOrizz.Click
         mnuImage_Popup(sender, e)
         If Not mnuImageReflex.Enabled Then Exit Sub
-        Dim Drawn As Image = picPicture.Image
-        picPicture.Image = Drawn.Clone
-        Drawn.Dispose()
+        CloneShownPicture()
         picPicture.Image.RotateFlip(RotateFlipType.RotateNoneFlipX)
         picPicture.Refresh()
     End Sub
@@ -1422,9 +1424,7 @@ Public Class Form1
             Dim OldPicHeight As Integer = picPicture.Height
             picPicture.Height = picPicture.Width
             picPicture.Width = OldPicHeight
-            Dim Drawn As Image = picPicture.Image
-            picPicture.Image = Drawn.Clone
-            Drawn.Dispose()
+            CloneShownPicture()
             picPicture.Image.RotateFlip(RotateFlipType.Rotate90FlipNone)
             picPicture.Refresh()
         Else
@@ -1432,9 +1432,7 @@ Public Class Form1
                 Dim OldPicHeight As Integer = picPicture.Height
                 picPicture.Height = picPicture.Width
                 picPicture.Width = OldPicHeight
-                Dim Drawn As Image = picPicture.Image
-                picPicture.Image = Drawn.Clone
-                Drawn.Dispose()
+                CloneShownPicture()
                 picPicture.Image.RotateFlip(RotateFlipType.Rotate270FlipNone)
                 picPicture.Refresh()
             End If
