@@ -183,7 +183,7 @@ Public Class Form1
             If Not VerifyRegistration() Then
                 ShowRegistrationMessage()
             End If
-            CheckAllowFilesControlAndAllowFilesControl()
+            CheckAllowFilesControl()
 
             ' Setting up the zoom
             With cmbZoom
@@ -711,7 +711,7 @@ Public Class Form1
                     Exit Sub
                 End If
                 lstFiles.Items.Add(txtPath.Text)
-                CheckAllowFilesControlAndAllowFilesControl()
+                CheckAllowFilesControl()
             End If
 
             If IO.Directory.Exists(txtPath.Text) Then
@@ -768,7 +768,7 @@ Public Class Form1
                 If nFiles > 1 Then ShowFiles(True)
             End If
 
-            CheckAllowFilesControlAndAllowFilesControl()
+            CheckAllowFilesControl()
         End If
     End Sub
 #End Region
@@ -923,7 +923,7 @@ Public Class Form1
             If lstFiles.Items.Count > 0 Then
                 lstFiles.SetSelected(0, True)
             End If
-            CheckAllowFilesControlAndAllowFilesControl()
+            CheckAllowFilesControl()
             Exit Sub
         End If
         lstFiles.SelectedIndex = selIndex - 1
@@ -1112,14 +1112,14 @@ Public Class Form1
             lstFiles.SelectedIndex += 1
         End If
     End Sub
-    Private Sub CheckAllowFilesControlAndAllowFilesControl()
+    Private Sub CheckAllowFilesControl()
         'Checks and allows, if necessary, control of some objects controlling the scroll of the liste in lstFiles
-        Dim theFalseAndTrueCondition As Boolean = IIf(lstFiles.Items.Count > 0, True, False)
-        chkScroll.Enabled = theFalseAndTrueCondition
-        txtScroll.Enabled = theFalseAndTrueCondition
-        btnUp.Enabled = theFalseAndTrueCondition
-        btnDown.Enabled = theFalseAndTrueCondition
-        btnDelete.Enabled = theFalseAndTrueCondition
+        Dim HasFiles As Boolean = lstFiles.Items.Count > 0
+        chkScroll.Enabled = HasFiles
+        txtScroll.Enabled = HasFiles
+        btnUp.Enabled = HasFiles
+        btnDown.Enabled = HasFiles
+        btnDelete.Enabled = HasFiles
     End Sub
 #End Region
 
