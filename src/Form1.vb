@@ -1231,7 +1231,7 @@ Public Class Form1
             PreferredLang = "en"
         End Try
     End Sub
-    Private Sub cmbUICulture_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbLang.SelectionChangeCommitted
+    Private Sub cmbLang_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbLang.SelectionChangeCommitted
         ' Copy the language selected 
         PreferredLang = cmbLang.SelectedValue
         ' ChangeUISettings replaces PreferredLang with cmbLang.Text, so the displayed text is the

@@ -61,7 +61,7 @@ Public Class StartTests
     Public Sub AChosenLanguageRelabelsTheWindowAndIsSavedForTheNextStartAndTheAboutBox()
         Using form As Form1 = Driver.Open()
             form.cmbLang.SelectedItem = "it"
-            Driver.Run(form, "cmbUICulture_SelectionChangeCommitted", form.cmbLang, EventArgs.Empty)
+            Driver.Run(form, "cmbLang_SelectionChangeCommitted", form.cmbLang, EventArgs.Empty)
             Assert.Equal("&Esci", form.mnuExit.Text)
             Assert.Equal("Trascina qui i file", form.lblError.Text)
         End Using
