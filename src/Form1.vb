@@ -1549,11 +1549,11 @@ Public Class Form1
     ''' The form fades to 30% when another window is activated and returns to full opacity when it
     ''' is activated again.
     ''' </summary>
-    Private Sub Form1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
+    Private Sub FadeOut(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
         Opacity = 0.3
     End Sub
 
-    Private Sub Form1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub FadeIn(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         Opacity = 1
     End Sub
 End Class
