@@ -962,12 +962,12 @@ Public Class Form1
     End Sub
     Private Sub mnuText_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuText.Popup
         ' Find is enabled for Text, RTF and ForcedText views.
-        Dim enableCndition As Boolean = _
-            IIf(FileInViewType = ViewTypes.NoneSelected Or _
+        Dim enableCondition As Boolean = _
+            Not (FileInViewType = ViewTypes.NoneSelected Or _
                 FileInViewType = ViewTypes.Image Or _
-                FileInViewType = ViewTypes.Multimedia, False, True)
-        mnuTextFind.Enabled = enableCndition
-        mnuTextFindNext.Enabled = enableCndition
+                FileInViewType = ViewTypes.Multimedia)
+        mnuTextFind.Enabled = enableCondition
+        mnuTextFindNext.Enabled = enableCondition
     End Sub
     Private Sub mnuHelpInfo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuHelpInfo.Click
         ShowAboutBox()
@@ -981,15 +981,15 @@ Public Class Form1
         about.Show()
     End Sub
     Private Sub mnuImage_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuImage.Popup
-        Dim enableCndition As Boolean = _
-             IIf(FileInViewType = ViewTypes.NoneSelected Or _
+        Dim enableCondition As Boolean = _
+             Not (FileInViewType = ViewTypes.NoneSelected Or _
                  FileInViewType = ViewTypes.Text Or _
                  FileInViewType = ViewTypes.RTF Or _
                  FileInViewType = ViewTypes.ForcedText Or _
-                 FileInViewType = ViewTypes.Multimedia, False, True)
-        mnuImageReflex.Enabled = enableCndition
-        mnuImageRotate.Enabled = enableCndition
-        mnuImageZoom.Enabled = enableCndition
+                 FileInViewType = ViewTypes.Multimedia)
+        mnuImageReflex.Enabled = enableCondition
+        mnuImageRotate.Enabled = enableCondition
+        mnuImageZoom.Enabled = enableCondition
     End Sub
     Private Sub mnuRegister_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuRegister.Click
         If VerifyRegistration() Then
@@ -1505,7 +1505,7 @@ Public Class Form1
     ''' current language. It bounces 5 pixels per 50 ms tick, which is 100 pixels per second.
     ''' </summary>
     Private Sub tmrLoadingBall_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrLoadingBall.Tick
-        picBall.Visible = IIf(lblError.Text = ObtainStringLang("strOpening") Or lblError.Text = ObtainStringLang("strDl"), True, False)
+        picBall.Visible = lblError.Text = ObtainStringLang("strOpening") Or lblError.Text = ObtainStringLang("strDl")
         If picBall.Left <= 0 Or BallR Then BallR = True : picBall.Left += 5
         If picBall.Left > (StatusBarPanelLoading.Width - picBall.Width) Or Not BallR Then BallR = False : picBall.Left -= 5
         If picBall.Top <= sbStatusBar.Top Or BallDown Then BallDown = True : picBall.Top += 5
