@@ -1040,11 +1040,8 @@ Public Class Form1
         If sel <= 0 Then Exit Sub
         tmp1 = lstFiles.SelectedItem
         tmp2 = lstFiles.Items.Item(sel - 1)
-        Dim swap As Object = tmp2
-        tmp2 = tmp1
-        tmp1 = swap
-        lstFiles.Items.Item(sel) = tmp1
-        lstFiles.Items.Item(sel - 1) = tmp2
+        lstFiles.Items.Item(sel) = tmp2
+        lstFiles.Items.Item(sel - 1) = tmp1
         ' Setting SelectedIndex raises SelectedIndexChanged, which reopens the moved file.
         lstFiles.SelectedIndex = sel - 1
     End Sub
@@ -1054,11 +1051,8 @@ Public Class Form1
         If sel < 0 Or sel = lstFiles.Items.Count - 1 Then Exit Sub
         tmp1 = lstFiles.SelectedItem
         tmp2 = lstFiles.Items.Item(sel + 1)
-        Dim swap As Object = tmp2
-        tmp2 = tmp1
-        tmp1 = swap
-        lstFiles.Items.Item(sel) = tmp1
-        lstFiles.Items.Item(sel + 1) = tmp2
+        lstFiles.Items.Item(sel) = tmp2
+        lstFiles.Items.Item(sel + 1) = tmp1
         lstFiles.SelectedIndex = sel + 1
     End Sub
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
@@ -1446,8 +1440,7 @@ Public Class Form1
     ''' SelectedValue is not what gets used; ZoomPreparateLong reads the combo text.
     ''' </summary>
     Private Sub cmbZoom_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbZoom.SelectionChangeCommitted
-        Dim StringZoomFactor As String = CType(cmbZoom.SelectedValue, String)
-        Zoom(ZoomPreparateLong(StringZoomFactor))
+        Zoom(ZoomPreparateLong(cmbZoom.SelectedValue))
     End Sub
     ''' <summary>
     ''' Reads cmbZoom.Text whatever the argument holds. "150%" and "150" both give 150; any other
