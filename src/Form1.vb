@@ -1471,16 +1471,16 @@ Public Class Form1
         lstIcons.View = View.SmallIcon
         lstImgIcons.Images.Clear()
         Dim iReaded As Integer
-        Dim icon16x16 As IntPtr = Nothing
-        Dim nIcon As IntPtr = Nothing
+        Dim iconLarge As IntPtr = Nothing
+        Dim iconSmall As IntPtr = Nothing
         ' With index -1 the call reports how many icons the file contains.
-        iReaded = ExtractIconEx(FileInView, -1, icon16x16, nIcon, -1)
+        iReaded = ExtractIconEx(FileInView, -1, iconLarge, iconSmall, -1)
         If iReaded > 0 Then
             Dim Counter As Integer = 0
             For i As Integer = 0 To iReaded - 1
-                ExtractIconEx(FileInView, i, icon16x16, nIcon, 1)
-                If Not icon16x16.Equals(IntPtr.Zero) Then
-                    Dim ic As Icon = Icon.FromHandle(nIcon)
+                ExtractIconEx(FileInView, i, iconLarge, iconSmall, 1)
+                If Not iconLarge.Equals(IntPtr.Zero) Then
+                    Dim ic As Icon = Icon.FromHandle(iconSmall)
                     lstImgIcons.Images.Add(ic)
                     lstIcons.Items.Add(CStr(Counter), Counter)
                     Counter += 1
