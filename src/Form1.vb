@@ -377,10 +377,7 @@ Public Class Form1
                     OldtbRotateValue = 2
                     cmbZoom.SelectedIndex = 8
                     ' Tries to open Image
-                    Dim OldImage As Image = picPicture.Image
-                    picPicture.Image = Image.FromFile(FileInView)
-                    ' Releases the previous picture and the file it holds open.
-                    If OldImage IsNot Nothing Then OldImage.Dispose()
+                    ShowPicture(Image.FromFile(FileInView))
                     FileInViewType = ViewTypes.Image
                     ShowControl(pnlPicture)
                     Fit()
@@ -483,9 +480,15 @@ Public Class Form1
     ''' drawn, so each turn works on a fresh clone put in its place, and the drawn one is released.
     ''' </summary>
     Private Sub CloneShownPicture()
-        Dim Drawn As Image = picPicture.Image
-        picPicture.Image = Drawn.Clone
-        Drawn.Dispose()
+        ShowPicture(picPicture.Image.Clone)
+    End Sub
+    ''' <summary>
+    ''' Puts Picture in the box and releases the one it replaces, with the file that one holds open.
+    ''' </summary>
+    Private Sub ShowPicture(ByVal Picture As Image)
+        Dim Shown As Image = picPicture.Image
+        picPicture.Image = Picture
+        If Shown IsNot Nothing Then Shown.Dispose()
     End Sub
     Private Sub mnuImageReflexVert_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuImageReflexVert.Click
         ' Windows raises the Image menu's Popup before a shortcut, and runs it only while the menu
