@@ -397,7 +397,12 @@ Public Class Form1
                         rtfText.ResetText()
                         ' Windows refuses a file that does not begin with {\rtf; Mono's RichTextBox reads
                         ' any file as RTF, so such a file is refused here to reach the plain-text try.
-                        If Not IO.File.ReadAllText(FileInView).StartsWith("{\rtf", StringComparison.Ordinal) Then Throw New ArgumentException
+                        ' Only those five characters are read, not the whole file.
+                        Dim Head(4) As Char
+                        Using Reader As New IO.StreamReader(FileInView)
+                            Reader.Read(Head, 0, Head.Length)
+                        End Using
+                        If New String(Head) <> "{\rtf" Then Throw New ArgumentException
                         rtfText.LoadFile(FileInView, RichTextBoxStreamType.RichText)
                         FileInViewType = ViewTypes.RTF
                         ShowControl(rtfText)
